@@ -294,6 +294,25 @@ Partial Public NotInheritable Class ConfidenceAddIn
         End If
     End Sub
 
+    Public Sub AddMenuBar()
+        commandBar = Application.CommandBars.Add("Project Confidence", MsoBarPosition.msoBarTop, False, True)
+        firstButton = commandBar.Controls.Add(MsoControlType.msoControlButton)
+        firstButton.Caption = "Run Simulation"
+        AddHandler firstButton.Click, AddressOf SimWindows
+        SecondButton = commandBar.Controls.Add(MsoControlType.msoControlButton)
+        SecondButton.Caption = "Enter Authorisation Code"
+        AddHandler SecondButton.Click, AddressOf enterauthcode
+        ThirdButton = commandBar.Controls.Add(MsoControlType.msoControlButton)
+        ThirdButton.Caption = "About"
+        AddHandler ThirdButton.Click, AddressOf aboutcode
+        commandBar.Visible = True
+    End Sub
+
+    Public Sub redo_menu()
+        commandBar.Delete()
+        AddMenuBar()
+    End Sub
+
     Private Sub aboutcode(ByVal ctrl As Microsoft.Office.Core.CommandBarButton, ByRef Cancel As Boolean)
         Dim about_box As New AboutBox1
         about_box.ShowDialog()
@@ -424,15 +443,15 @@ Partial Public NotInheritable Class ConfidenceAddIn
                 For datapoint = 1 To 99
                     Results.ProbabilityResults.Text = Results.ProbabilityResults.Text & Str(datapoint) & "% ="
 
-                    Results.ProbabilityResults.Text = Results.ProbabilityResults.Text & OneResult(Int(datapoint * get_requirements.Requested_Iterations.Value / 100 - 1)) & vbCrLf
-                    Results.ResultsChart.Series(0).Points.AddXY(OneResult(Int(datapoint * get_requirements.Requested_Iterations.Value / 100 - 1)), datapoint)
+                    Results.ProbabilityResults.Text = Results.ProbabilityResults.Text & OneResult(Int(datapoint * get_requirements.Requested_Iterations.Value / 100)) & vbCrLf
+                    Results.ResultsChart.Series(0).Points.AddXY(OneResult(Int(datapoint * get_requirements.Requested_Iterations.Value / 100)), datapoint)
                 Next
 
                 For datapoint = 991 To 999
                     Results.ProbabilityResults.Text = Results.ProbabilityResults.Text & Str(datapoint / 10) & "% ="
 
-                    Results.ProbabilityResults.Text = Results.ProbabilityResults.Text & OneResult(Int(datapoint / 10 * get_requirements.Requested_Iterations.Value / 100 - 1)) & vbCrLf
-                    Results.ResultsChart.Series(0).Points.AddXY(OneResult(Int(datapoint / 10 * get_requirements.Requested_Iterations.Value / 100 - 1)), datapoint / 10)
+                    Results.ProbabilityResults.Text = Results.ProbabilityResults.Text & OneResult(Int(datapoint / 10 * get_requirements.Requested_Iterations.Value / 100)) & vbCrLf
+                    Results.ResultsChart.Series(0).Points.AddXY(OneResult(Int(datapoint / 10 * get_requirements.Requested_Iterations.Value / 100)), datapoint / 10)
                 Next
 
                 Results.CriticalityResults.Text = "PROJECT CONFIDENCE Task criticality analysis report" & vbCrLf & "*******************************************" & vbCrLf & vbCrLf
@@ -454,6 +473,7 @@ Partial Public NotInheritable Class ConfidenceAddIn
                 ' End Criticality calculation addition
 
                 Results.ResultsChart.Series(0).LegendText = "Probability report for task " & job_end_task
+                Results.Label4.Text = job_end_task
 
                 Results.ShowDialog()
 
