@@ -17,7 +17,7 @@ Public Class HostWindow
         Me.Project = project
         Me.AddIn = addIn
         Text = "Example host"
-        Size = New Size(900, 500)
+        Size = New Size(1000, 500)
         For Each heading As String In {"Number", "Name", "Duration (days)", "Finish", "Critical", "Number20"}
             taskList.Columns.Add(heading, If(heading = "Name", 250, 150))
         Next

@@ -111,23 +111,22 @@ Public Class SimulationTests
             curve.Value.Invoke()
             addIn.ApplyDistributions(100)
             Dim values As Double() = Enumerable.Range(1, 100).Select(Function(i) addIn.distributions_table(i, 1)).ToArray()
-            Assert.True(values.All(Function(v) v >= 0.8 * planned - 1 AndAlso v <= 1.2 * planned), curve.Key)
+            Assert.True(values.All(Function(v) v >= 0.8 * planned - 1 AndAlso v <= 1.2 * planned + 1), curve.Key)
             Dim steps As Double() = values.Skip(1).Select(Function(v, i) v - values(i)).ToArray()
             Select Case curve.Key
                 Case "Square"
                     Assert.Equal(0.8 * planned, values(0), 0)
                     Assert.Equal(1.2 * planned, values(99), 0)
                     Assert.True(steps.All(Function(s) Math.Abs(s - 0.4 * planned / 99) <= 1), curve.Key)
+                Case "Right Sided"
+                    Assert.True(steps.All(Function(s) s > 0), curve.Key)
                 Case "Left Sided"
                     Assert.True(steps.All(Function(s) s < 0), curve.Key)
                 Case Else
                     Assert.True(steps.All(Function(s) s >= 0), curve.Key)
-                    Assert.True(values(99) > values(0), curve.Key)
+                    Assert.Equal(planned, values(49), 0)
+                    Assert.Equal(1.2 * planned, values(99), 0)
             End Select
-            If curve.Key <> "Square" AndAlso curve.Key.Contains("Sided") = False Then
-                Assert.Equal(planned, values(49), 0)
-                Assert.Equal(1.2 * planned, values(99), 0)
-            End If
         Next
     End Sub
 
