@@ -15,7 +15,6 @@ Namespace System.Windows.Forms.DataVisualization.Charting
     End Enum
 
     Public Enum Docking
-        Top = 0
         Bottom = 2
     End Enum
 
