@@ -282,11 +282,11 @@ Partial Public NotInheritable Class ConfidenceAddIn
 
     Private Sub ThisAddIn_Startup(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Startup
         If ConfidenceKeyOK() Then
-            If CDbl(Application.Version) <= 11 Then 'version 11 = Project 2003; 12 = 2007; 14 = 2010: 15 = 2013
+            If Val(Application.Version) <= 11 Then 'version 11 = Project 2003; 12 = 2007; 14 = 2010: 15 = 2013
 
                 MsgBox("This version of Confidence Risk Manager is to run on Microsoft Project 2007, 2010 & 2013.  This is an earlier version of Microsoft Project and can not support Confidence Risk Manager.")
 
-            ElseIf CDbl(Application.Version) > 15 Then
+            ElseIf Val(Application.Version) > 15 Then
                 MsgBox("This version of Confidence Risk Manager is to run on Microsoft Project 2007, 2010 & 2013.  This is a later version of Microsoft Project and is not supported by Confidence Risk Manage Version 1")
             Else
                 AddMenuBar()
@@ -389,11 +389,15 @@ Partial Public NotInheritable Class ConfidenceAddIn
                 Application.Calculation = PjCalculation.pjManual
                 Application.ScreenUpdating = False
                 Dim iteration_requirement As String = Str(get_requirements.Requested_Iterations.Value)
+                Dim planned_durations(total_active_tasks) As Object
+                For task = 1 To total_active_tasks
+                    planned_durations(task) = Application.ActiveSelection.Tasks(active_tasks_table(task)).Duration
+                Next
                 For iteration = 1 To get_requirements.Requested_Iterations.Value
 
                     ' For each iteration set the duration of each task
                     For task = 1 To total_active_tasks
-                        rand_iteration = Int(1 + (Rnd() * 99))
+                        rand_iteration = Int(1 + (Rnd() * 100))
                         Application.ActiveSelection.Tasks(active_tasks_table(task)).Duration = Int(distributions_table(rand_iteration, task))
                     Next
                     Application.CalculateProject()
@@ -405,6 +409,11 @@ Partial Public NotInheritable Class ConfidenceAddIn
                         End If
                     Next
                 Next
+                ' Put the plan's durations back and schedule it again
+                For task = 1 To total_active_tasks
+                    Application.ActiveSelection.Tasks(active_tasks_table(task)).Duration = planned_durations(task)
+                Next
+                Application.CalculateProject()
                 get_requirements.Dispose()
                 SimEnd = Now()
                 Application.Calculation = PjCalculation.pjAutomatic
@@ -462,7 +471,6 @@ Partial Public NotInheritable Class ConfidenceAddIn
                 Results.CriticalityResults.Text = Results.CriticalityResults.Text & "Run by: " & My.User.Name & vbCrLf
                 Results.CriticalityResults.Text = Results.CriticalityResults.Text & "Run on computer: " & My.Computer.Name & vbCrLf
                 Results.CriticalityResults.Text = Results.CriticalityResults.Text & "Simulation Started: " & SimStart & vbCrLf & "Simulation completed: " & SimEnd & vbCrLf & job_end_task & vbCrLf & vbCrLf
-                Results.CriticalityResults.Text = Results.CriticalityResults.Text & "Simulation Started: " & SimStart & vbCrLf & "Simulation completed: " & SimEnd & vbCrLf & job_end_task & vbCrLf & vbCrLf
 
                 For next_task_list = 1 To total_active_tasks
                     Results.CriticalityResults.Text = Results.CriticalityResults.Text & "(" & Str(active_tasks_table(next_task_list)) & ") " & Application.ActiveSelection.Tasks(active_tasks_table(next_task_list)).Name & " "
@@ -500,7 +508,7 @@ Partial Public NotInheritable Class ConfidenceAddIn
         Dim task_number As Long
         'Count the number of active tasks
         For task_number = 1 To total_tasks
-            If Application.ActiveSelection.Tasks(task_number).PercentComplete <> 100 And Application.ActiveSelection.Tasks(task_number).Summary <> True Then
+            If Application.ActiveSelection.Tasks(task_number).PercentComplete <> 100 And Application.ActiveSelection.Tasks(task_number).Summary <> True And Application.ActiveSelection.Tasks(task_number).SubProjectReadOnly <> True Then
                 total_active_tasks = total_active_tasks + 1
             End If
         Next

@@ -58,9 +58,8 @@ Public Class Results
         ResultsChart.Select()
 
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            ' The last argument appends, so saving to an existing file adds the report after the
-            ' old content instead of replacing it.
-            My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, ProbabilityResults.Text, True)
+            ' The last argument is False, so saving to an existing file replaces its content.
+            My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, ProbabilityResults.Text, False)
         End If
     End Sub
 
@@ -73,8 +72,8 @@ Public Class Results
         ResultsChart.Select()
 
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            ' Appends to an existing file, as the probability report save does.
-            My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, CriticalityResults.Text, True)
+            ' Replaces an existing file's content, as the probability report save does.
+            My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, CriticalityResults.Text, False)
         End If
 
     End Sub
@@ -87,17 +86,19 @@ Public Class Results
             .AllowPrintToFile = False
             .AllowSelection = False
             .AllowSomePages = False
-            .Document = DialogsPrintDocument
+            .Document = GDialogsPrintDocument
+            ' Page settings of the document's own keep these margins when the printer settings are
+            ' copied onto it after the dialog.
+            .Document.DefaultPageSettings = New System.Drawing.Printing.PageSettings(.PrinterSettings)
             ' Margins are in hundredths of an inch, so 25 gives a quarter-inch border.
-            .PrinterSettings.DefaultPageSettings.Margins.Top = 25
-            .PrinterSettings.DefaultPageSettings.Margins.Bottom = 25
-            .PrinterSettings.DefaultPageSettings.Margins.Left = 25
-            .PrinterSettings.DefaultPageSettings.Margins.Right = 25
+            .Document.DefaultPageSettings.Margins.Top = 25
+            .Document.DefaultPageSettings.Margins.Bottom = 25
+            .Document.DefaultPageSettings.Margins.Left = 25
+            .Document.DefaultPageSettings.Margins.Right = 25
         End With
 
         If PrintDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-            ' The document is created new on each click, so the printer chosen in the dialog must
-            ' be copied onto it before Print.
+            ' The printer chosen in the dialog goes onto the document before Print.
             GDialogsPrintDocument.PrinterSettings = PrintDialog1.PrinterSettings
             ' The hidden Label4 holds the end-task text printed under the chart. It must stay on
             ' the form.
@@ -144,6 +145,8 @@ Public Class Results
 
 
         e.HasMorePages = False
+        fntPrintFont.Dispose()
+        strTextFormat.Dispose()
 
     End Sub
     ''' <summary>
@@ -184,6 +187,8 @@ Public Class Results
         Else
             e.HasMorePages = False
         End If
+        fntPrintFont.Dispose()
+        strTextFormat.Dispose()
     End Sub
 
     Private Sub PrintCritReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintCritReport.Click
@@ -194,10 +199,11 @@ Public Class Results
             .AllowSelection = False
             .AllowSomePages = False
             .Document = DialogsPrintDocument
-            .PrinterSettings.DefaultPageSettings.Margins.Top = 25
-            .PrinterSettings.DefaultPageSettings.Margins.Bottom = 25
-            .PrinterSettings.DefaultPageSettings.Margins.Left = 25
-            .PrinterSettings.DefaultPageSettings.Margins.Right = 25
+            .Document.DefaultPageSettings = New System.Drawing.Printing.PageSettings(.PrinterSettings)
+            .Document.DefaultPageSettings.Margins.Top = 25
+            .Document.DefaultPageSettings.Margins.Bottom = 25
+            .Document.DefaultPageSettings.Margins.Left = 25
+            .Document.DefaultPageSettings.Margins.Right = 25
         End With
 
         If PrintDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
@@ -216,10 +222,11 @@ Public Class Results
             .AllowSelection = False
             .AllowSomePages = False
             .Document = DialogsPrintDocument
-            .PrinterSettings.DefaultPageSettings.Margins.Top = 25
-            .PrinterSettings.DefaultPageSettings.Margins.Bottom = 25
-            .PrinterSettings.DefaultPageSettings.Margins.Left = 25
-            .PrinterSettings.DefaultPageSettings.Margins.Right = 25
+            .Document.DefaultPageSettings = New System.Drawing.Printing.PageSettings(.PrinterSettings)
+            .Document.DefaultPageSettings.Margins.Top = 25
+            .Document.DefaultPageSettings.Margins.Bottom = 25
+            .Document.DefaultPageSettings.Margins.Left = 25
+            .Document.DefaultPageSettings.Margins.Right = 25
         End With
 
         If PrintDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then

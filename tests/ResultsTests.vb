@@ -47,7 +47,7 @@ Public Class ResultsTests
     End Sub
 
     <Fact>
-    Public Sub SaveReport_Twice_AppendsTheText()
+    Public Sub SaveReport_OverAnExistingFile_ReplacesIt()
         Dim folder As String = Path.Combine(Path.GetTempPath(), "confidence-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
         Dim reports As New Dictionary(Of String, String)
@@ -67,7 +67,7 @@ Public Class ResultsTests
                                  Next
                              End Sub)
             For Each report In reports
-                Assert.Equal(report.Value & report.Value, File.ReadAllText(report.Key))
+                Assert.Equal(report.Value, File.ReadAllText(report.Key))
             Next
         Finally
             Directory.Delete(folder, True)

@@ -66,12 +66,14 @@ Friend Module Session
     End Function
 
     ''' <summary>
-    ''' Runs a simulation from the bar's first button on data/small.txt: 100 iterations of the
-    ''' Normal Distribution between 80% and 120%, then hands the Results window to onResults, with
-    ''' the Dialogs to queue what its own dialogs need, and closes it. Returns the forms seen.
+    ''' Runs a simulation from the bar's first button on data/small.txt, after onOpen where given:
+    ''' 100 iterations of the Normal Distribution between 80% and 120%, or what onSettings sets
+    ''' in their place, then hands the Results window to onResults, with the Dialogs to queue what
+    ''' its own dialogs need, and closes it. Returns the forms seen.
     ''' </summary>
-    Friend Function Simulate(ByVal onResults As Action(Of Form, Dialogs)) As List(Of String)
+    Friend Function Simulate(ByVal onResults As Action(Of Form, Dialogs), Optional ByVal onSettings As Action(Of Form) = Nothing, Optional ByVal onOpen As Action = Nothing) As List(Of String)
         Dim bar As CommandBar = OpenWithBar("small.txt")
+        If onOpen IsNot Nothing Then onOpen()
         Dim d As New Dialogs
         d.Answer(Dialogs.Named("horizon_preSim"),
                  Sub(f)
@@ -79,6 +81,7 @@ Friend Module Session
                      Dialogs.Find(Of NumericUpDown)(f, "Left_Tail").Value = 80
                      Dialogs.Find(Of NumericUpDown)(f, "right_tail").Value = 120
                      Dialogs.Find(Of NumericUpDown)(f, "Requested_Iterations").Value = 100
+                     If onSettings IsNot Nothing Then onSettings(f)
                      Dialogs.Press(f, "Run_Button")
                  End Sub)
         d.Answer(Dialogs.Named("Results"),

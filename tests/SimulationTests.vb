@@ -16,6 +16,9 @@ Public Class SimulationTests
         Dim points As Integer
         Dim seen As List(Of String) = Nothing
         Dim bar As CommandBar = Session.OpenWithBar("small.txt")
+        Session.Project.SelectAll()
+        Dim tasks = Session.Project.ActiveSelection.Tasks
+        Dim plan As String() = Enumerable.Range(1, tasks.Count).Select(Function(n) tasks(n).Duration & " " & tasks(n).Finish).ToArray()
         Using d As New Dialogs
             d.Answer(Dialogs.Named("horizon_preSim"),
                      Sub(f)
@@ -74,6 +77,43 @@ Public Class SimulationTests
             Assert.Contains("(" & Str(number) & ") " & Session.Project.ActiveSelection.Tasks(number).Name & " Critical  0 times out of  150 iterations =>  0%", criticality)
             Assert.Equal(0, Session.Project.ActiveSelection.Tasks(number).Number20)
         Next
+        ' The plan's durations and dates are back after the run.
+        Assert.Equal(plan, Enumerable.Range(1, tasks.Count).Select(Function(n) tasks(n).Duration & " " & tasks(n).Finish))
+    End Sub
+
+    <Fact>
+    Public Sub SquareCurve_DrawsUpToTheRightTail()
+        Dim probability As String = Nothing
+        Session.Simulate(Sub(f, d) probability = Dialogs.Find(Of TextBox)(f, "ProbabilityResults").Text,
+                         Sub(f)
+                             Dialogs.Find(Of RadioButton)(f, "Square_Button").Checked = True
+                             Dialogs.Find(Of NumericUpDown)(f, "Left_Tail").Value = 100
+                             Dialogs.Find(Of NumericUpDown)(f, "right_tail").Value = 200
+                             Dialogs.Find(Of NumericUpDown)(f, "Requested_Iterations").Value = 5000
+                         End Sub)
+        ' The last of the 100 entries doubles Foundations' 20 days: after Survey's 2 days it ends on
+        ' day 42 at 16:00. One draw in a hundred takes it, so the top 0.1% of 5000 runs end then.
+        Dim top As String = probability.Split({vbCrLf}, StringSplitOptions.None).Single(Function(l) l.StartsWith(" 99.9% ="))
+        Assert.Equal(New Date(2027, 3, 1).AddDays(41).AddHours(16), CDate(top.Substring(top.IndexOf("% =") + 3)))
+    End Sub
+
+    <Fact>
+    Public Sub ReadOnlySubprojectTask_IsLeftOutOfTheRun()
+        Dim listed As String() = Nothing
+        Dim counted As String = Nothing
+        Dim criticality As String = Nothing
+        Session.Simulate(Sub(f, d) criticality = Dialogs.Find(Of TextBox)(f, "CriticalityResults").Text,
+                         Sub(f)
+                             listed = Dialogs.Find(Of ComboBox)(f, "End_Task_Combo_Box").Items.Cast(Of String)().ToArray()
+                             counted = Dialogs.Find(Of Label)(f, "Label12").Text
+                         End Sub,
+                         Sub()
+                             Session.Project.SelectAll()
+                             Session.Project.ActiveSelection.Tasks(5).SubProjectReadOnly = True
+                         End Sub)
+        Assert.Equal({" 3: Foundations", " 4: Walls", " 6: Fit windows", " 7: Handover"}, listed)
+        Assert.Equal(" 4", counted)
+        Assert.DoesNotContain("Order windows", criticality)
     End Sub
 
     <Fact>
