@@ -65,6 +65,13 @@ Friend Module Session
         Return Project.CommandBars(0)
     End Function
 
+    ''' <summary>Each task's duration and finish, in task order.</summary>
+    Friend Function Schedule() As String()
+        Project.SelectAll()
+        Dim tasks = Project.ActiveSelection.Tasks
+        Return Enumerable.Range(1, tasks.Count).Select(Function(n) tasks(n).Duration & " " & tasks(n).Finish).ToArray()
+    End Function
+
     ''' <summary>
     ''' Runs a simulation from the bar's first button on data/small.txt, after onOpen where given:
     ''' 100 iterations of the Normal Distribution between 80% and 120%, or what onSettings sets

@@ -16,9 +16,7 @@ Public Class SimulationTests
         Dim points As Integer
         Dim seen As List(Of String) = Nothing
         Dim bar As CommandBar = Session.OpenWithBar("small.txt")
-        Session.Project.SelectAll()
-        Dim tasks = Session.Project.ActiveSelection.Tasks
-        Dim plan As String() = Enumerable.Range(1, tasks.Count).Select(Function(n) tasks(n).Duration & " " & tasks(n).Finish).ToArray()
+        Dim plan As String() = Session.Schedule()
         Using d As New Dialogs
             d.Answer(Dialogs.Named("horizon_preSim"),
                      Sub(f)
@@ -78,7 +76,7 @@ Public Class SimulationTests
             Assert.Equal(0, Session.Project.ActiveSelection.Tasks(number).Number20)
         Next
         ' The plan's durations and dates are back after the run.
-        Assert.Equal(plan, Enumerable.Range(1, tasks.Count).Select(Function(n) tasks(n).Duration & " " & tasks(n).Finish))
+        Assert.Equal(plan, Session.Schedule())
     End Sub
 
     <Fact>
@@ -119,16 +117,14 @@ Public Class SimulationTests
     <Fact>
     Public Sub CancelInTheSettings_SimulatesNothing()
         Dim bar As CommandBar = Session.OpenWithBar("small.txt")
-        Session.Project.SelectAll()
-        Dim tasks = Session.Project.ActiveSelection.Tasks
-        Dim before As Integer() = Enumerable.Range(1, tasks.Count).Select(Function(n) tasks(n).Duration).ToArray()
+        Dim before As String() = Session.Schedule()
         Using d As New Dialogs
             d.Answer(Dialogs.Named("horizon_preSim"), Sub(f) Dialogs.Press(f, "Cancel_Button"))
             bar.Controls(0).Execute()
             d.Done()
             Assert.Equal({"horizon_preSim"}, d.Seen)
         End Using
-        Assert.Equal(before, Enumerable.Range(1, tasks.Count).Select(Function(n) tasks(n).Duration))
+        Assert.Equal(before, Session.Schedule())
         Assert.Equal(1, Session.Project.CommandBars.Count)
     End Sub
 
