@@ -369,9 +369,9 @@ Partial Public NotInheritable Class ConfidenceAddIn
                     Case "Square"
                         CreateSquareDistribution(100, get_requirements.Left_Tail.Value / 100, get_requirements.right_tail.Value / 100)
                     Case "Left Sided Right-Angle Triangle"
-                        CreateLeftRightAngleDistribtion(100, get_requirements.Left_Tail.Value / 100, get_requirements.right_tail.Value / 100)
+                        CreateLeftRightAngleDistribution(100, get_requirements.Left_Tail.Value / 100, get_requirements.right_tail.Value / 100)
                     Case "Right Sided Right-Angle Triangle"
-                        CreateRightRightAngleDistribtion(100, get_requirements.Left_Tail.Value / 100, get_requirements.right_tail.Value / 100)
+                        CreateRightRightAngleDistribution(100, get_requirements.Left_Tail.Value / 100, get_requirements.right_tail.Value / 100)
                     Case "Normal Distribution"
                         CreateNormalDistribution(100, get_requirements.Left_Tail.Value / 100, get_requirements.right_tail.Value / 100)
                     Case "Pyramid"
@@ -3655,7 +3655,7 @@ Partial Public NotInheritable Class ConfidenceAddIn
 
     End Sub
 
-    Public Sub CreateRightRightAngleDistribtion(ByVal Resolution As Long, ByVal LeftTail As Double, ByVal RightTail As Double)
+    Public Sub CreateRightRightAngleDistribution(ByVal Resolution As Long, ByVal LeftTail As Double, ByVal RightTail As Double)
         'Low discrepancy right angle 'right' sided probability distribution function
 
         Dim LoopOne As Integer
@@ -3676,7 +3676,7 @@ Partial Public NotInheritable Class ConfidenceAddIn
 
         Next
     End Sub
-    Public Sub CreateLeftRightAngleDistribtion(ByVal Resolution As Long, ByVal LeftTail As Double, ByVal RightTail As Double)
+    Public Sub CreateLeftRightAngleDistribution(ByVal Resolution As Long, ByVal LeftTail As Double, ByVal RightTail As Double)
         'Low discrepancy right angle 'left' sided probability distribution function
 
         Dim LoopOne As Integer

@@ -134,8 +134,8 @@ Public Class SimulationTests
         Dim addIn = Session.AddIn
         Dim curves As New Dictionary(Of String, Action) From {
             {"Square", Sub() addIn.CreateSquareDistribution(100, 0.8, 1.2)},
-            {"Right Sided", Sub() addIn.CreateRightRightAngleDistribtion(100, 0.8, 1.2)},
-            {"Left Sided", Sub() addIn.CreateLeftRightAngleDistribtion(100, 0.8, 1.2)},
+            {"Right Sided", Sub() addIn.CreateRightRightAngleDistribution(100, 0.8, 1.2)},
+            {"Left Sided", Sub() addIn.CreateLeftRightAngleDistribution(100, 0.8, 1.2)},
             {"Normal", Sub() addIn.CreateNormalDistribution(100, 0.8, 1.2)},
             {"Pyramid", Sub() addIn.CreatePeakDistribution(100, 0.8, 1.2)},
             {"Double Pyramid", Sub() addIn.CreateDoublePeakDistribution(100, 0.8, 1.2)}}
