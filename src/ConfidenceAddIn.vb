@@ -333,7 +333,6 @@ Partial Public NotInheritable Class ConfidenceAddIn
 
         Dim get_requirements As New horizon_preSim
         Dim Results As Results
-        Dim Task_Value As Integer
         Count_Tasks()
         If total_active_tasks < 1 Then
 
@@ -352,8 +351,8 @@ Partial Public NotInheritable Class ConfidenceAddIn
             Dim next_task_list As Integer
             Dim rand_iteration As Long
             Dim job_end_task As String
-            Dim Left_Task_Value As String
-            Dim Right_Task_Value As String
+            Dim Left_Tail_Value As String
+            Dim Right_Tail_Value As String
             Dim task_to_analyse As Long
             Dim end_task_pointer As Integer
             Dim datapoint As Integer
@@ -382,8 +381,8 @@ Partial Public NotInheritable Class ConfidenceAddIn
 
                 ApplyDistributions(100)
 
-                Left_Task_Value = Str(get_requirements.Left_Tail.Value)
-                Right_Task_Value = Str(get_requirements.right_tail.Value)
+                Left_Tail_Value = Str(get_requirements.Left_Tail.Value)
+                Right_Tail_Value = Str(get_requirements.right_tail.Value)
 
                 ReDim results_table(total_active_tasks, get_requirements.Requested_Iterations.Value)
                 Application.Calculation = PjCalculation.pjManual
@@ -428,10 +427,10 @@ Partial Public NotInheritable Class ConfidenceAddIn
 
                 For next_task_list = 1 To total_active_tasks
                     If active_tasks_table(next_task_list) = task_to_analyse Then
-                        Task_Value = next_task_list
+                        end_task_pointer = next_task_list
                     End If
                 Next
-                task_to_analyse = Task_Value
+                task_to_analyse = end_task_pointer
 
                 ReDim OneResult(get_requirements.Requested_Iterations.Value)
                 For iteration = 0 To get_requirements.Requested_Iterations.Value
@@ -443,7 +442,7 @@ Partial Public NotInheritable Class ConfidenceAddIn
                 Results.ProbabilityResults.Text = "PROJECT CONFIDENCE Probability analysis report" & vbCrLf & "*************************************" & vbCrLf & vbCrLf
                 Results.ProbabilityResults.Text = Results.ProbabilityResults.Text & "Distribution: " & Type_of_Distribution_Curve & vbCrLf
                 Results.ProbabilityResults.Text = Results.ProbabilityResults.Text & "Number of iterations: " & iteration_requirement & vbCrLf
-                Results.ProbabilityResults.Text = Results.ProbabilityResults.Text & "Left tail value: " & Left_Task_Value & vbCrLf & "Right tail value: " & Right_Task_Value & vbCrLf
+                Results.ProbabilityResults.Text = Results.ProbabilityResults.Text & "Left tail value: " & Left_Tail_Value & vbCrLf & "Right tail value: " & Right_Tail_Value & vbCrLf
                 Results.ProbabilityResults.Text = Results.ProbabilityResults.Text & "End task: " & job_end_task & vbCrLf
                 Results.ProbabilityResults.Text = Results.ProbabilityResults.Text & "Run by: " & My.User.Name & vbCrLf
                 Results.ProbabilityResults.Text = Results.ProbabilityResults.Text & "Run on computer: " & My.Computer.Name & vbCrLf
@@ -466,7 +465,7 @@ Partial Public NotInheritable Class ConfidenceAddIn
                 Results.CriticalityResults.Text = "PROJECT CONFIDENCE Task criticality analysis report" & vbCrLf & "*******************************************" & vbCrLf & vbCrLf
                 Results.CriticalityResults.Text = Results.CriticalityResults.Text & "Distribution: " & Type_of_Distribution_Curve & vbCrLf
                 Results.CriticalityResults.Text = Results.CriticalityResults.Text & "Number of iterations: " & iteration_requirement & vbCrLf
-                Results.CriticalityResults.Text = Results.CriticalityResults.Text & "Left tail value: " & Left_Task_Value & vbCrLf & "Right tail value: " & Right_Task_Value & vbCrLf
+                Results.CriticalityResults.Text = Results.CriticalityResults.Text & "Left tail value: " & Left_Tail_Value & vbCrLf & "Right tail value: " & Right_Tail_Value & vbCrLf
                 Results.CriticalityResults.Text = Results.CriticalityResults.Text & "End task: " & job_end_task & vbCrLf
                 Results.CriticalityResults.Text = Results.CriticalityResults.Text & "Run by: " & My.User.Name & vbCrLf
                 Results.CriticalityResults.Text = Results.CriticalityResults.Text & "Run on computer: " & My.Computer.Name & vbCrLf
