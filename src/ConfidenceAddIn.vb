@@ -542,15 +542,11 @@ Partial Public NotInheritable Class ConfidenceAddIn
     Public Sub CreateSquareDistribution(ByVal WidthOfDistribution As Long, ByVal LeftTail As Double, ByVal RightTail As Double)
         'Low discrepancy square probability distribution function
 
-        Dim LeftTailLimit As Double
-        Dim RightTailLimit As Double
         Dim LoopOne As Long
 
-        LeftTailLimit = LeftTail
-        RightTailLimit = RightTail
         ReDim DistributionCurve(WidthOfDistribution)
         For LoopOne = 1 To WidthOfDistribution
-            DistributionCurve(LoopOne) = LeftTailLimit + ((LoopOne - 1) * ((RightTailLimit - LeftTail) / (WidthOfDistribution - 1)))
+            DistributionCurve(LoopOne) = LeftTail + ((LoopOne - 1) * ((RightTail - LeftTail) / (WidthOfDistribution - 1)))
         Next
 
     End Sub
@@ -562,8 +558,6 @@ Partial Public NotInheritable Class ConfidenceAddIn
         Dim RandomSelector As Integer
         Dim LowDiscSeq(1000) As Double
 
-        Dim HeightCurve() As Double
-        Dim DistCurve() As Double
         Dim ProbRange As Double
         Dim CurveMinimum As Double
         Dim StepVariable As Integer
@@ -1570,15 +1564,10 @@ Partial Public NotInheritable Class ConfidenceAddIn
         LowDiscSeq(999) = 0.984188612
         LowDiscSeq(1000) = 1
 
-        DistCurve = LowDiscSeq
-
-
-        ReDim HeightCurve(WidthOfDistribution)
-
         ReDim DistributionCurve(WidthOfDistribution)
         For LoopOne = 0 To WidthOfDistribution
             ProbabilityFactor = Int((LoopOne * 1000) / WidthOfDistribution)
-            DistributionCurve(LoopOne) = DistCurve(ProbabilityFactor)
+            DistributionCurve(LoopOne) = LowDiscSeq(ProbabilityFactor)
 
         Next
         ProbRange = RightTail - LeftTail
@@ -1596,8 +1585,6 @@ Partial Public NotInheritable Class ConfidenceAddIn
         Dim RandomSelector As Integer
         Dim LowDiscSeq(1000) As Double
 
-        Dim HeightCurve() As Double
-        Dim DistCurve() As Double
         Dim ProbRange As Double
         Dim CurveMinimum As Double
         Dim StepVariable As Integer
@@ -2603,15 +2590,11 @@ Partial Public NotInheritable Class ConfidenceAddIn
         LowDiscSeq(998) = 0.968377223
         LowDiscSeq(999) = 0.97763932
         LowDiscSeq(1000) = 1
-        DistCurve = LowDiscSeq
-
-
-        ReDim HeightCurve(WidthOfDistribution)
 
         ReDim DistributionCurve(WidthOfDistribution)
         For LoopOne = 0 To WidthOfDistribution
             ProbabilityFactor = Int((LoopOne * 1000) / WidthOfDistribution)
-            DistributionCurve(LoopOne) = DistCurve(ProbabilityFactor)
+            DistributionCurve(LoopOne) = LowDiscSeq(ProbabilityFactor)
 
         Next
         ProbRange = RightTail - LeftTail
@@ -2628,8 +2611,6 @@ Partial Public NotInheritable Class ConfidenceAddIn
         Dim RandomSelector As Integer
         Dim LowDiscSeq(1000) As Double
 
-        Dim HeightCurve() As Double
-        Dim DistCurve() As Double
         Dim ProbRange As Double
         Dim CurveMinimum As Double
         Dim StepVariable As Integer
@@ -3635,15 +3616,11 @@ Partial Public NotInheritable Class ConfidenceAddIn
         LowDiscSeq(998) = 0.8592
         LowDiscSeq(999) = 0.8851
         LowDiscSeq(1000) = 1
-        DistCurve = LowDiscSeq
-
-
-        ReDim HeightCurve(WidthOfDistribution)
 
         ReDim DistributionCurve(WidthOfDistribution)
         For LoopOne = 0 To WidthOfDistribution
             ProbabilityFactor = Int((LoopOne * 1000) / WidthOfDistribution)
-            DistributionCurve(LoopOne) = DistCurve(ProbabilityFactor)
+            DistributionCurve(LoopOne) = LowDiscSeq(ProbabilityFactor)
 
         Next
         ProbRange = RightTail - LeftTail
