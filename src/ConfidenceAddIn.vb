@@ -556,7 +556,7 @@ Partial Public NotInheritable Class ConfidenceAddIn
         Dim LoopOne As Long
         Dim ProbabilityFactor As Double
         Dim RandomSelector As Integer
-        Dim LowDiscSeq(1000) As Double
+        Dim LowDiscSeq(max_distribution_resolution) As Double
 
         Dim ProbRange As Double
         Dim CurveMinimum As Double
@@ -1566,7 +1566,7 @@ Partial Public NotInheritable Class ConfidenceAddIn
 
         ReDim DistributionCurve(WidthOfDistribution)
         For LoopOne = 0 To WidthOfDistribution
-            ProbabilityFactor = Int((LoopOne * 1000) / WidthOfDistribution)
+            ProbabilityFactor = Int((LoopOne * max_distribution_resolution) / WidthOfDistribution)
             DistributionCurve(LoopOne) = LowDiscSeq(ProbabilityFactor)
 
         Next
@@ -1583,7 +1583,7 @@ Partial Public NotInheritable Class ConfidenceAddIn
         Dim LoopOne As Long
         Dim ProbabilityFactor As Double
         Dim RandomSelector As Integer
-        Dim LowDiscSeq(1000) As Double
+        Dim LowDiscSeq(max_distribution_resolution) As Double
 
         Dim ProbRange As Double
         Dim CurveMinimum As Double
@@ -2593,7 +2593,7 @@ Partial Public NotInheritable Class ConfidenceAddIn
 
         ReDim DistributionCurve(WidthOfDistribution)
         For LoopOne = 0 To WidthOfDistribution
-            ProbabilityFactor = Int((LoopOne * 1000) / WidthOfDistribution)
+            ProbabilityFactor = Int((LoopOne * max_distribution_resolution) / WidthOfDistribution)
             DistributionCurve(LoopOne) = LowDiscSeq(ProbabilityFactor)
 
         Next
@@ -2609,7 +2609,7 @@ Partial Public NotInheritable Class ConfidenceAddIn
         Dim LoopOne As Long
         Dim ProbabilityFactor As Double
         Dim RandomSelector As Integer
-        Dim LowDiscSeq(1000) As Double
+        Dim LowDiscSeq(max_distribution_resolution) As Double
 
         Dim ProbRange As Double
         Dim CurveMinimum As Double
@@ -3619,7 +3619,7 @@ Partial Public NotInheritable Class ConfidenceAddIn
 
         ReDim DistributionCurve(WidthOfDistribution)
         For LoopOne = 0 To WidthOfDistribution
-            ProbabilityFactor = Int((LoopOne * 1000) / WidthOfDistribution)
+            ProbabilityFactor = Int((LoopOne * max_distribution_resolution) / WidthOfDistribution)
             DistributionCurve(LoopOne) = LowDiscSeq(ProbabilityFactor)
 
         Next
