@@ -555,12 +555,9 @@ Partial Public NotInheritable Class ConfidenceAddIn
 
         Dim LoopOne As Long
         Dim ProbabilityFactor As Double
-        Dim RandomSelector As Integer
         Dim LowDiscSeq(max_distribution_resolution) As Double
 
         Dim ProbRange As Double
-        Dim CurveMinimum As Double
-        Dim StepVariable As Integer
 
         LowDiscSeq(0) = 0
         LowDiscSeq(1) = 0.015811388
@@ -1582,12 +1579,9 @@ Partial Public NotInheritable Class ConfidenceAddIn
 
         Dim LoopOne As Long
         Dim ProbabilityFactor As Double
-        Dim RandomSelector As Integer
         Dim LowDiscSeq(max_distribution_resolution) As Double
 
         Dim ProbRange As Double
-        Dim CurveMinimum As Double
-        Dim StepVariable As Integer
 
         LowDiscSeq(0) = 0
         LowDiscSeq(1) = 0.02236068
@@ -2608,12 +2602,9 @@ Partial Public NotInheritable Class ConfidenceAddIn
 
         Dim LoopOne As Long
         Dim ProbabilityFactor As Double
-        Dim RandomSelector As Integer
         Dim LowDiscSeq(max_distribution_resolution) As Double
 
         Dim ProbRange As Double
-        Dim CurveMinimum As Double
-        Dim StepVariable As Integer
 
         LowDiscSeq(0) = 0
         LowDiscSeq(1) = 0.1149
@@ -3635,8 +3626,6 @@ Partial Public NotInheritable Class ConfidenceAddIn
         'Low discrepancy right angle 'right' sided probability distribution function
 
         Dim LoopOne As Integer
-        Dim ProbabilityFactor As Double
-        Dim RandomSelector As Integer
         Dim LowDiscSeq(Resolution) As Double
         Dim ProbRange As Double
 
@@ -3656,8 +3645,6 @@ Partial Public NotInheritable Class ConfidenceAddIn
         'Low discrepancy right angle 'left' sided probability distribution function
 
         Dim LoopOne As Integer
-        Dim ProbabilityFactor As Integer
-        Dim RandomSelector As Integer
         Dim LowDiscSeq(Resolution) As Double
         Dim ProbRange As Double
 

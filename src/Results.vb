@@ -113,12 +113,9 @@ Public Class Results
     ''' </summary>
     Private Sub GDialogsPrintDocument_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles GDialogsPrintDocument.PrintPage
 
-        Dim LinesPerPage As Integer
-        Dim CharsPerPage As Integer
         Dim rectPrintingArea As RectangleF
         Dim sizF As SizeF
         Dim fntPrintFont As System.Drawing.Font
-        Dim strPrintString As String
         Dim strTextFormat As New StringFormat
 
         fntPrintFont = New Font("Arial", 10)
