@@ -4,8 +4,8 @@
 ''' </summary>
 Public Class Results
     Dim strFileName As String
-    Private WithEvents DialogsPrintDocument As System.Drawing.Printing.PrintDocument
-    Private WithEvents GDialogsPrintDocument As System.Drawing.Printing.PrintDocument
+    Private WithEvents ReportPrintDocument As System.Drawing.Printing.PrintDocument
+    Private WithEvents GraphPrintDocument As System.Drawing.Printing.PrintDocument
     Dim stfFileNAme As String
     ''' <summary>
     ''' Text still to be printed. The report page handler removes each page's text from it, so every
@@ -80,13 +80,13 @@ Public Class Results
 
     Private Sub ProbabilityGraphToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProbabilityGraphToolStripMenuItem1.Click
 
-        GDialogsPrintDocument = New System.Drawing.Printing.PrintDocument
+        GraphPrintDocument = New System.Drawing.Printing.PrintDocument
         With PrintDialog1
             .AllowCurrentPage = False
             .AllowPrintToFile = False
             .AllowSelection = False
             .AllowSomePages = False
-            .Document = GDialogsPrintDocument
+            .Document = GraphPrintDocument
             ' Page settings of the document's own keep these margins when the printer settings are
             ' copied onto it after the dialog.
             .Document.DefaultPageSettings = New System.Drawing.Printing.PageSettings(.PrinterSettings)
@@ -99,19 +99,19 @@ Public Class Results
 
         If PrintDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             ' The printer chosen in the dialog goes onto the document before Print.
-            GDialogsPrintDocument.PrinterSettings = PrintDialog1.PrinterSettings
+            GraphPrintDocument.PrinterSettings = PrintDialog1.PrinterSettings
             ' The hidden Label4 holds the end-task text printed under the chart. It must stay on
             ' the form.
             strPrintRecord = Label4.Text
 
-            GDialogsPrintDocument.Print()
+            GraphPrintDocument.Print()
         End If
     End Sub
     ''' <summary>
     ''' Always prints one page: a heading, the chart scaled into a fixed 800 by 400 box, then two
     ''' text lines below it. The box is in page units, hundredths of an inch by default.
     ''' </summary>
-    Private Sub GDialogsPrintDocument_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles GDialogsPrintDocument.PrintPage
+    Private Sub GraphPrintDocument_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles GraphPrintDocument.PrintPage
 
         Dim rectPrintingArea As RectangleF
         Dim sizF As SizeF
@@ -150,7 +150,7 @@ Public Class Results
     ''' Prints strPrintRecord page by page. For 5000 characters where 3000 fit, page 1 prints 3000
     ''' and leaves 2000 for page 2. Empty text prints a blank page and stops.
     ''' </summary>
-    Private Sub DialogsPrintDocument_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles DialogsPrintDocument.PrintPage
+    Private Sub ReportPrintDocument_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles ReportPrintDocument.PrintPage
 
         Dim LinesPerPage As Integer
         Dim CharsPerPage As Integer
@@ -189,13 +189,13 @@ Public Class Results
     End Sub
 
     Private Sub PrintCritReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintCritReport.Click
-        DialogsPrintDocument = New System.Drawing.Printing.PrintDocument
+        ReportPrintDocument = New System.Drawing.Printing.PrintDocument
         With PrintDialog1
             .AllowCurrentPage = False
             .AllowPrintToFile = False
             .AllowSelection = False
             .AllowSomePages = False
-            .Document = DialogsPrintDocument
+            .Document = ReportPrintDocument
             .Document.DefaultPageSettings = New System.Drawing.Printing.PageSettings(.PrinterSettings)
             .Document.DefaultPageSettings.Margins.Top = 25
             .Document.DefaultPageSettings.Margins.Bottom = 25
@@ -204,21 +204,21 @@ Public Class Results
         End With
 
         If PrintDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-            DialogsPrintDocument.PrinterSettings = PrintDialog1.PrinterSettings
+            ReportPrintDocument.PrinterSettings = PrintDialog1.PrinterSettings
             strPrintRecord = CriticalityResults.Text
 
-            DialogsPrintDocument.Print()
+            ReportPrintDocument.Print()
         End If
     End Sub
 
     Private Sub PrintProbabilityReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintProbabilityReport.Click
-        DialogsPrintDocument = New System.Drawing.Printing.PrintDocument
+        ReportPrintDocument = New System.Drawing.Printing.PrintDocument
         With PrintDialog1
             .AllowCurrentPage = False
             .AllowPrintToFile = False
             .AllowSelection = False
             .AllowSomePages = False
-            .Document = DialogsPrintDocument
+            .Document = ReportPrintDocument
             .Document.DefaultPageSettings = New System.Drawing.Printing.PageSettings(.PrinterSettings)
             .Document.DefaultPageSettings.Margins.Top = 25
             .Document.DefaultPageSettings.Margins.Bottom = 25
@@ -227,10 +227,10 @@ Public Class Results
         End With
 
         If PrintDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-            DialogsPrintDocument.PrinterSettings = PrintDialog1.PrinterSettings
+            ReportPrintDocument.PrinterSettings = PrintDialog1.PrinterSettings
             strPrintRecord = ProbabilityResults.Text
 
-            DialogsPrintDocument.Print()
+            ReportPrintDocument.Print()
         End If
     End Sub
 
